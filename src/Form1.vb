@@ -108,7 +108,7 @@ Public Class Form1
                 BX_Wireless.SelectedItem = lines(7)
                 BX_Quality.SelectedItem = lines(8)
                 BX_TriggerSpeed.SelectedItem = lines(9)
-                If lines(10).Contains("V") Then 'let us have some backward compatibility.
+                If lines.Length > 10 AndAlso lines(10).Contains("V") Then 'let us have some backward compatibility.
                     Ll_Version.Text = lines(10)
                 End If
             End If

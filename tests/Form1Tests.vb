@@ -69,6 +69,11 @@ Public Class Form1Tests
         Open()
         Assert.Equal({"Français", "Video", "10s", "2", "15", "2", "30s", "Arrêt", "Élevée", "Fast", "V1.4"},
                      {Text("BX_Language"), Text("BX_Mode"), Text("BX_Delay"), Text("NS_Hour"), Text("NS_Min"), Text("BX_Mshot"), Text("BX_VideoLen"), Text("BX_Wireless"), Text("BX_Quality"), Text("BX_TriggerSpeed"), Text("Ll_Version")})
+
+        ' An older file has the ten settings and no version line.
+        File.WriteAllLines("CONFIG.CFG", {"Deutsch", "Photo", "3min", "0", "3", "2", "10s", "Aus", "Hoch", "Fast"})
+        Open()
+        Assert.Equal({"Deutsch", "3min", "Aus", "Fast", ""}, {Text("BX_Language"), Text("BX_Delay"), Text("BX_Wireless"), Text("BX_TriggerSpeed"), Text("Ll_Version")})
     End Sub
 
     <Fact>
