@@ -124,9 +124,11 @@ Public Class Form1
             ' reachable network: weak signal".
             Index = FileContents.LastIndexOf(Chr(13) & Chr(10) & "Cell:")
             If Index <> -1 Then
-                ' Skip the CRLF so the line starts at "Cell:" and runs up to the next CRLF.
+                ' Skip the CRLF so the line starts at "Cell:" and runs up to the next CRLF, or to
+                ' the end of the file when it is the last line.
                 Index += 2
                 CellIndex = FileContents.IndexOf(Chr(13) & Chr(10), Index)
+                If CellIndex = -1 Then CellIndex = FileContents.Length
                 Line = FileContents.Substring(Index, CellIndex - Index)
                 Index = Line.IndexOf("[")
                 If Index <> -1 Then

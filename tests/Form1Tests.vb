@@ -91,6 +91,10 @@ Public Class Form1Tests
         Assert.Equal("SIM not inserted", Text("Ll_CellError"))
         Assert.True(Shown("Ll_CellError") And Shown("P_Warning"))
 
+        File.WriteAllText("LOG.txt", "boot" & vbCrLf & "Cell: [6]")
+        Open()
+        Assert.Equal("SIM is locked by PUK", Text("Ll_CellError"))
+
         File.WriteAllText("LOG.txt", "Cell: [7]" & vbCrLf & "done" & vbCrLf)
         Open()
         Assert.False(Shown("Ll_CellError") Or Shown("P_Warning"))
