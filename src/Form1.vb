@@ -184,14 +184,17 @@ Public Class Form1
     Private Sub BX_Language_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BX_Language.SelectedIndexChanged
         Dim IntQuality As Integer
         Dim IntTriggerSpeed As Integer
-        ' Assigning a new DataSource resets the selection, so the quality and trigger indexes are
-        ' saved here and put back after each rebind.
+        Dim IntWireless As Integer
+        ' Assigning a new DataSource resets the selection, so the cellular, quality and trigger
+        ' indexes are saved here and put back after each rebind.
+        IntWireless = BX_Wireless.SelectedIndex
         IntQuality = BX_Quality.SelectedIndex
         IntTriggerSpeed = BX_TriggerSpeed.SelectedIndex
         If BX_Language.SelectedIndex = 0 Then
             Ll_Language.Text = "Language"
             Ll_Wireless.Text = "Cellular"
             BX_Wireless.DataSource = BX_OnOffListEn
+            BX_Wireless.SelectedIndex = IntWireless
             Ll_Mode.Text = "Mode"
             Ll_Delay.Text = "Delay"
             Ll_Mshot.Text = "Multi-shot"
@@ -209,6 +212,7 @@ Public Class Form1
             Ll_Language.Text = "Langue"
             Ll_Wireless.Text = "Cellulaire"
             BX_Wireless.DataSource = BX_OnOffListFr
+            BX_Wireless.SelectedIndex = IntWireless
             Ll_Mode.Text = "Mode"
             Ll_Delay.Text = "Délai"
             Ll_Mshot.Text = "Multi-photos"
@@ -225,6 +229,7 @@ Public Class Form1
             Ll_Language.Text = "Sprache"
             Ll_Wireless.Text = "Mobilfunk"
             BX_Wireless.DataSource = BX_OnOffListDe
+            BX_Wireless.SelectedIndex = IntWireless
             Ll_Mode.Text = "Modus"
             Ll_Delay.Text = "Verzögerungszeit"
             Ll_Mshot.Text = "Mehrfachnahme"
@@ -296,6 +301,8 @@ Public Class Form1
         ' BX_Language fires its handler, which rebinds the localized lists.
         BX_Language.DataSource = BX_LanguageList
         BX_Wireless.DataSource = BX_OnOffListEn
+        ' Cellular defaults to the first entry, "On".
+        BX_Wireless.SelectedIndex = 0
         BX_Mode.DataSource = BX_ModeList
         BX_Delay.DataSource = BX_DelayList
         ' The default delay is "1min".

@@ -101,15 +101,16 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Language_RelabelsAndRebindsKeepingQualityAndTriggerSpeed()
+    Public Sub Language_RelabelsAndRebindsKeepingCellularQualityAndTriggerSpeed()
         Open()
+        Box("BX_Wireless").SelectedIndex = 1
         Box("BX_Quality").SelectedIndex = 0
         Box("BX_TriggerSpeed").SelectedIndex = 0
         Box("BX_Language").SelectedItem = "Français"
-        Assert.Equal({"Langue", "Cellulaire", "Marche", "Élevée", "Fast"},
+        Assert.Equal({"Langue", "Cellulaire", "Arrêt", "Élevée", "Fast"},
                      {Text("Ll_Language"), Text("Ll_Wireless"), Text("BX_Wireless"), Text("BX_Quality"), Text("BX_TriggerSpeed")})
         Box("BX_Language").SelectedItem = "Deutsch"
-        Assert.Equal({"Sprache", "Mobilfunk", "An", "Hoch", "Fast"},
+        Assert.Equal({"Sprache", "Mobilfunk", "Aus", "Hoch", "Fast"},
                      {Text("Ll_Language"), Text("Ll_Wireless"), Text("BX_Wireless"), Text("BX_Quality"), Text("BX_TriggerSpeed")})
     End Sub
 
