@@ -122,12 +122,12 @@ Public Class Form1
             ' The last "Cell:" line in the log wins, and it is only found when a CRLF comes before
             ' it. The number between the brackets picks the message, so "Cell: [7]" shows "No
             ' reachable network: weak signal".
-            Index = FileContents.LastIndexOf(Chr(13) & Chr(10) & "Cell:")
+            Index = FileContents.LastIndexOf(vbCrLf & "Cell:")
             If Index <> -1 Then
                 ' Skip the CRLF so the line starts at "Cell:" and runs up to the next CRLF, or to
                 ' the end of the file when it is the last line.
                 Index += 2
-                CellIndex = FileContents.IndexOf(Chr(13) & Chr(10), Index)
+                CellIndex = FileContents.IndexOf(vbCrLf, Index)
                 If CellIndex = -1 Then CellIndex = FileContents.Length
                 Line = FileContents.Substring(Index, CellIndex - Index)
                 Index = Line.IndexOf("[")
@@ -206,7 +206,7 @@ Public Class Form1
             BX_TriggerSpeed.DataSource = BX_TriggerSpeedListEn
             BX_TriggerSpeed.SelectedIndex = IntTriggerSpeed
 
-            Button1.Text = "SAVE SETTINGS" + Chr(13) + Chr(10) + "ADJUST DATE-TIME"
+            Button1.Text = "SAVE SETTINGS" + vbCrLf + "ADJUST DATE-TIME"
             Ll_Factory.Text = "Factory reset"
         ElseIf BX_Language.SelectedIndex = 1 Then
             Ll_Language.Text = "Langue"
@@ -223,7 +223,7 @@ Public Class Form1
             Ll_TriggerSpeed.Text = "Trigger speed"
             BX_TriggerSpeed.DataSource = BX_TriggerSpeedListFr
             BX_TriggerSpeed.SelectedIndex = IntTriggerSpeed
-            Button1.Text = "SAUVEGARDER CONFIGURATION" + Chr(13) + Chr(10) + "AJUSTER DATE-HEURE"
+            Button1.Text = "SAUVEGARDER CONFIGURATION" + vbCrLf + "AJUSTER DATE-HEURE"
             Ll_Factory.Text = "Réinit.état d'usine"
         Else
             Ll_Language.Text = "Sprache"
@@ -240,7 +240,7 @@ Public Class Form1
             Ll_TriggerSpeed.Text = "Trigger speed"
             BX_TriggerSpeed.DataSource = BX_TriggerSpeedListDe
             BX_TriggerSpeed.SelectedIndex = IntTriggerSpeed
-            Button1.Text = "SAVE SETTINGS" + Chr(13) + Chr(10) + "ADJUST DATE-TIME"
+            Button1.Text = "SAVE SETTINGS" + vbCrLf + "ADJUST DATE-TIME"
             Ll_Factory.Text = "Werkseinstellung"
         End If
     End Sub
@@ -395,18 +395,18 @@ Public Class Form1
         File_WrReq.Close()
 
         ' Localized display text is stored, in the same line order that LoadSettings reads back.
-        Strbuf = BX_Language.SelectedValue.ToString + Chr(13) + Chr(10)
-        Strbuf = Strbuf + BX_Mode.SelectedValue.ToString + Chr(13) + Chr(10)
-        Strbuf = Strbuf + BX_Delay.SelectedValue.ToString + Chr(13) + Chr(10)
-        Strbuf = Strbuf & NS_Hour.Value & Chr(13) & Chr(10)
-        Strbuf = Strbuf & NS_Min.Value & Chr(13) & Chr(10)
-        Strbuf = Strbuf + BX_Mshot.SelectedValue.ToString + Chr(13) + Chr(10)
-        Strbuf = Strbuf + BX_VideoLen.SelectedValue.ToString + Chr(13) + Chr(10)
-        Strbuf = Strbuf + BX_Wireless.SelectedValue.ToString + Chr(13) + Chr(10)
-        Strbuf = Strbuf + BX_Quality.SelectedValue.ToString + Chr(13) + Chr(10)
-        Strbuf = Strbuf + BX_TriggerSpeed.SelectedValue.ToString + Chr(13) + Chr(10)
+        Strbuf = BX_Language.SelectedValue.ToString + vbCrLf
+        Strbuf = Strbuf + BX_Mode.SelectedValue.ToString + vbCrLf
+        Strbuf = Strbuf + BX_Delay.SelectedValue.ToString + vbCrLf
+        Strbuf = Strbuf & NS_Hour.Value & vbCrLf
+        Strbuf = Strbuf & NS_Min.Value & vbCrLf
+        Strbuf = Strbuf + BX_Mshot.SelectedValue.ToString + vbCrLf
+        Strbuf = Strbuf + BX_VideoLen.SelectedValue.ToString + vbCrLf
+        Strbuf = Strbuf + BX_Wireless.SelectedValue.ToString + vbCrLf
+        Strbuf = Strbuf + BX_Quality.SelectedValue.ToString + vbCrLf
+        Strbuf = Strbuf + BX_TriggerSpeed.SelectedValue.ToString + vbCrLf
         ' The version label is carried over, so a version read at load is kept in the saved file.
-        Strbuf = Strbuf + Ll_Version.Text + Chr(13) + Chr(10)
+        Strbuf = Strbuf + Ll_Version.Text + vbCrLf
         File_WrCfg.Write(Strbuf)
         File_WrCfg.Close()
         Me.Close()
