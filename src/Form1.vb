@@ -326,7 +326,7 @@ Public Class Form1
         Dim Strbuf As String = String.Empty
         Dim DateTimeOut As DateTime = DateTime.Now
 
-        Strbuf = Strbuf + "" & Chr(34) & "config" & Chr(34) & ":{"
+        Strbuf = Strbuf + Chr(34) & "config" & Chr(34) & ":{"
         Select Case BX_Mode.SelectedIndex
             Case 0 'Photo"
                 Strbuf = Strbuf + Chr(34) & "captureMode" & Chr(34) & ":" & Chr(34) & "photo" & Chr(34) & "," & Chr(34) & "delay" & Chr(34) & ":"
@@ -337,7 +337,7 @@ Public Class Form1
                 Strbuf = Strbuf + Chr(34) & "captureMode" & Chr(34) & ":" & Chr(34) & "timelapse" & Chr(34) & "," & Chr(34) & "timeLapse" & Chr(34) & ":"
                 ' The interval is sent in whole seconds, for example 1 h 30 min gives 3600 + 1800
                 ' = 5400.
-                Strbuf = Strbuf + CStr(((NS_Hour.Value * 3600) + (NS_Min.Value * 60))) & ","
+                Strbuf = Strbuf + CStr((NS_Hour.Value * 3600) + (NS_Min.Value * 60)) & ","
             Case 2 'Video
                 Strbuf = Strbuf + Chr(34) & "captureMode" & Chr(34) & ":" & Chr(34) & "video" & Chr(34) & "," & Chr(34) & "delay" & Chr(34) & ":"
                 Strbuf = Strbuf + Chr(34) & BX_Delay.SelectedValue.ToString.ToLower & Chr(34) & ","
