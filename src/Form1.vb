@@ -328,7 +328,7 @@ Public Class Form1
 
         Strbuf = Strbuf + Chr(34) & "config" & Chr(34) & ":{"
         Select Case BX_Mode.SelectedIndex
-            Case 0 'Photo"
+            Case 0 'Photo
                 Strbuf = Strbuf + Chr(34) & "captureMode" & Chr(34) & ":" & Chr(34) & "photo" & Chr(34) & "," & Chr(34) & "delay" & Chr(34) & ":"
                 ' The shown delay text is lowercased, so "Instant" becomes "instant" and "1min"
                 ' stays "1min".
@@ -358,7 +358,7 @@ Public Class Form1
 
         ' This is the local time of the click. Seconds and milliseconds are always written as
         ' zero, and the offset is always written as -00:00, whatever the local zone.
-        Strbuf = Strbuf + Chr(34) + DateTimeOut.Year.ToString & "-" 'Year}-{Month}-{DayOfMonth}T{Hour}:{Minute}:{Second}.{Millisecond}{TimeZone}
+        Strbuf = Strbuf + Chr(34) + DateTimeOut.Year.ToString & "-" '{Year}-{Month}-{DayOfMonth}T{Hour}:{Minute}:{Second}.{Millisecond}{TimeZone}
         Strbuf = Strbuf + DateTimeOut.Month.ToString("00") & "-"
         Strbuf = Strbuf + DateTimeOut.Day.ToString("00")
         Strbuf = Strbuf + "T" + DateTimeOut.Hour.ToString("00") & ":"
